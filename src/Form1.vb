@@ -213,9 +213,9 @@ Public Class Form1
                     sourceFilePath = .FileName
                     txtFileName.Text = sourceFilePath
 
-                    ' The last "\"-separated part is the file name: "C:\docs\a.pdf" gives "a.pdf"
-                    ' and a destination of "C:\docs\", with the trailing backslash kept.
-                    temp = sourceFilePath.Split("\")
+                    ' The last "\"- or "/"-separated part is the file name: "C:\docs\a.pdf" gives
+                    ' "a.pdf" and a destination of "C:\docs\", with the trailing separator kept.
+                    temp = sourceFilePath.Split("\"c, "/"c)
                     sourceFileName = temp(temp.GetUpperBound(0))
 
                     InitDestDerectory = sourceFilePath.Replace(sourceFileName, "")
@@ -273,7 +273,7 @@ Public Class Form1
         If IsTrial Then
             Dim pagerange() As String = txtpagerange.Text.Split(";")
             Dim totalPageNo As Integer
-            If txtpage.Text = "" Then
+            If Not IsNumeric(txtpage.Text) Then
                 totalPageNo = totalPage
             Else : totalPageNo = Double.Parse(txtpage.Text)
             End If
@@ -289,10 +289,9 @@ Public Class Form1
             End If
         End If
 
-        pdf.t = New System.Threading.Thread(AddressOf BackgroundProcess)
-        pdf.t.Start()
-
         If checkTextFields() = True Then
+            pdf.t = New System.Threading.Thread(AddressOf BackgroundProcess)
+            pdf.t.Start()
             Dim s As New clsSplit
             Dim tempoutputfilename As String
             ' Replace is case-sensitive and removes every ".pdf": "report.pdf" becomes "report",
@@ -584,7 +583,7 @@ Public Class Form1
 
             Dim pagerange() As String = txtpagerange.Text.Split(";")
             Dim totalPageNo As Integer
-            If txtpage.Text = "" Then
+            If Not IsNumeric(txtpage.Text) Then
                 totalPageNo = totalPage
             Else : totalPageNo = Double.Parse(txtpage.Text)
             End If

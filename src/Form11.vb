@@ -380,22 +380,20 @@ Partial Public Class Form11
             Dim tempfilename As String
             ' Swaps all four parallel arrays between the selected slot and the one above. Swapping
             ' only some of them would pair a file with another file's page range.
-            With pdf
-                temppageFrom = .pageFrom(i)
-                temppageTo = .pageTo(i)
-                temptotalPages = .totalPages(i)
-                tempfilename = .filename(i)
+            temppageFrom = pdf.pageFrom(i)
+            temppageTo = pdf.pageTo(i)
+            temptotalPages = pdf.totalPages(i)
+            tempfilename = pdf.filename(i)
 
-                .pageFrom(i) = .pageFrom(point)
-                .pageTo(i) = .pageTo(point)
-                .totalPages(i) = .totalPages(point)
-                .filename(i) = .filename(point)
+            pdf.pageFrom(i) = pdf.pageFrom(point)
+            pdf.pageTo(i) = pdf.pageTo(point)
+            pdf.totalPages(i) = pdf.totalPages(point)
+            pdf.filename(i) = pdf.filename(point)
 
-                .pageFrom(point) = temppageFrom
-                .pageTo(point) = temppageTo
-                .totalPages(point) = temptotalPages
-                .filename(point) = tempfilename
-            End With
+            pdf.pageFrom(point) = temppageFrom
+            pdf.pageTo(point) = temppageTo
+            pdf.totalPages(point) = temptotalPages
+            pdf.filename(point) = tempfilename
             refreshList()
 
             ' After the rebuild, the moved entry is at index i, so the selection follows it.
@@ -418,22 +416,20 @@ Partial Public Class Form11
             Dim temppageTo As Integer
             Dim temptotalPages As Integer
             Dim tempfilename As String
-            With pdf
-                temppageFrom = .pageFrom(i)
-                temppageTo = .pageTo(i)
-                temptotalPages = .totalPages(i)
-                tempfilename = .filename(i)
+            temppageFrom = pdf.pageFrom(i)
+            temppageTo = pdf.pageTo(i)
+            temptotalPages = pdf.totalPages(i)
+            tempfilename = pdf.filename(i)
 
-                .pageFrom(i) = .pageFrom(point)
-                .pageTo(i) = .pageTo(point)
-                .totalPages(i) = .totalPages(point)
-                .filename(i) = .filename(point)
+            pdf.pageFrom(i) = pdf.pageFrom(point)
+            pdf.pageTo(i) = pdf.pageTo(point)
+            pdf.totalPages(i) = pdf.totalPages(point)
+            pdf.filename(i) = pdf.filename(point)
 
-                .pageFrom(point) = temppageFrom
-                .pageTo(point) = temppageTo
-                .totalPages(point) = temptotalPages
-                .filename(point) = tempfilename
-            End With
+            pdf.pageFrom(point) = temppageFrom
+            pdf.pageTo(point) = temppageTo
+            pdf.totalPages(point) = temptotalPages
+            pdf.filename(point) = tempfilename
             refreshList()
 
             lstFiles.Items(i).Selected = True

@@ -86,7 +86,13 @@ Public Class Welcome2008
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Writes the same log as LicenseDNAform.WriteFile, beside the exe, and tells the user.
+    ''' </summary>
     Public Function WriteFile(ByVal ex As Exception) As Boolean
+        File.WriteAllLines(Path.Combine(ApplicationPath(), "log" & productId.ToString & ".txt"), New String() {Date.Now.ToString, "Message" & ex.Message, "Source" & ex.Source, "Track" & ex.StackTrace})
+        MsgBox("An Error was occured, Log file has been written, please contact the Product Manufacturer for more help and close the application", MsgBoxStyle.Critical, "Error")
+        Return False
     End Function
 
     Public Shared Function IsConnectedToInternet() As Boolean
@@ -135,6 +141,7 @@ Public Class Welcome2008
     End Function
 
     Private Function ReadTrialParametersFromSystem(ByVal iproductId As Integer) As String
+        Return ReadExpiryDate(iproductId)
     End Function
 
     Private Sub btnbuy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbuy.Click
@@ -224,7 +231,7 @@ Public Class Welcome2008
 
     Private Sub Welcome2008_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim strimagepath As String = ApplicationPath() & "\"
+            Dim strimagepath As String = ApplicationPath() & Path.DirectorySeparatorChar
             ProductLogo.Image = Image.FromFile(strimagepath + "pdfsplitter.gif")
             lblProductname.Text = sproductname
             lblcopyright.Text = copyright

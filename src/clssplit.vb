@@ -94,7 +94,7 @@ Public Class clsSplit
             MessageBox.Show("Page range greater than number of pages in the document")
             Return
         End If
-        For i = firstPage To lastPage
+        For i = firstPage To lastPage Step -1
             desPdf.Append(splitToSingle(pdf, i))
         Next
         desPdf.Save(PDFDestinationFile)
@@ -233,8 +233,8 @@ Public Class clsSplit
                 desPdfFilePath = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & numOfOutputFiles & ".pdf", "\\", "\")
                 ' Slot numOfOutputFiles - 1 keeps the lists zero-based while file numbers start at
                 ' 1.
-                splitNFileNames(numOfOutputFiles - 1) = DestPDFFileName & "_" & numOfOutputFiles & ".pdf"
-                splitNFilePath(numOfOutputFiles - 1) = desPdfFilePath
+                splitFileNames(numOfOutputFiles - 1) = DestPDFFileName & "_" & numOfOutputFiles & ".pdf"
+                splitFilePath(numOfOutputFiles - 1) = desPdfFilePath
                 splitPDF.Save(desPdfFilePath)
                 ' Clearing empties the document so the next chunk starts with no pages.
                 splitPDF.Clear()
@@ -244,8 +244,8 @@ Public Class clsSplit
         ' Leftover pages, fewer than PageN, form one last, shorter file.
         If j <> 0 Then
             desPdfFilePath = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & numOfOutputFiles + 1 & ".pdf", "\\", "\")
-            splitNFileNames(numOfOutputFiles) = DestPDFFileName & "_" & numOfOutputFiles + 1 & ".pdf"
-            splitNFilePath(numOfOutputFiles) = desPdfFilePath
+            splitFileNames(numOfOutputFiles) = DestPDFFileName & "_" & numOfOutputFiles + 1 & ".pdf"
+            splitFilePath(numOfOutputFiles) = desPdfFilePath
             splitPDF.Save(desPdfFilePath)
         End If
 
@@ -354,7 +354,7 @@ Public Class clsSplit
                         MsgBox(pageNumError)
                     End Try
                 ElseIf IsNumeric(endPage) Then
-                    If endPage < startPage Then
+                    If Val(endPage) < Val(startPage) Then
                         'Call the Split for reverse split
                         Try
                             tempPDF(pageNumber) = "temp" & pageNumber & ".pdf"
@@ -407,15 +407,27 @@ Public Class clsSplit
             splitFilePath(index) = desPdfFile
             tempPDF = Nothing
         Next
+        t.Abort()
         MsgBox("File processing complete successfully.")
     End Sub
 
     ''' <summary>
-    ''' Public entry for joining files. The message reports the destination path.
+    ''' Public entry for joining files. Each file gives only its pages pdf.pageFrom to pdf.pageTo of
+    ''' the same slot, through a temp file as in splitAndMerge. The message reports the destination path.
     ''' </summary>
     Public Sub Merge(ByVal filenames() As String, ByVal destPDFFileName As String)
-
-        mergeFiles(filenames, destPDFFileName)
+        Dim tempPDF(filenames.GetUpperBound(0)) As String
+        Dim fso As Object = CreateObject("Scripting.FileSystemObject")
+        For i As Integer = 0 To filenames.GetUpperBound(0)
+            If filenames(i) <> "" Then
+                tempPDF(i) = "temp" & i & ".pdf"
+                normalSplit(filenames(i), tempPDF(i), pdf.pageFrom(i), pdf.pageTo(i))
+            End If
+        Next
+        mergeFiles(tempPDF, destPDFFileName)
+        For Each temp As String In tempPDF
+            If temp <> "" AndAlso fso.FileExists(temp) Then fso.DeleteFile(temp, True)
+        Next
         MsgBox("File processing complete successfully" & vbNewLine & "File Saved in :" & destPDFFileName & " ")
 
     End Sub

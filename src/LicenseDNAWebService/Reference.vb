@@ -11,6 +11,71 @@ Imports System.Xml.Serialization
 
 Namespace LicenseDNAWebService
     
+    '''<summary>
+    ''' Proxy of the licence web service: only the calls that LicenseDNAform makes. Its address is the
+    ''' appSettings key "PDFSplitMerge.LicenseDNAWebService.Service1".
+    '''</summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="Service1Soap", [Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class Service1
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        Public Sub New()
+            MyBase.New
+            Me.Url = System.Configuration.ConfigurationSettings.AppSettings("PDFSplitMerge.LicenseDNAWebService.Service1")
+        End Sub
+        
+        <SoapDocumentMethod("http://tempuri.org/ActivateProduct")>  _
+        Public Function ActivateProduct(ByVal firstName As String, ByVal lastName As String, ByVal email As String, ByVal volumeSerial As String, ByVal productId As Integer, ByVal productCode As String) As String
+            Dim results() As Object = Me.Invoke("ActivateProduct", New Object() {firstName, lastName, email, volumeSerial, productId, productCode})
+            Return CType(results(0),String)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/SendRunTimeErrorsToServer")>  _
+        Public Function SendRunTimeErrorsToServer(ByVal osSerialNumber As String, ByVal manufacturer As String, ByVal memory As String, ByVal productId As Integer, ByVal userName As String, ByVal computerName As String, ByVal model As String, ByVal cpuClockSpeed As String, ByVal fileName As String, ByVal application As String, ByVal productName As String, ByVal osVersion As String, ByVal osFullVersion As String, ByVal volumeSerial As String, ByVal firstName As String, ByVal lastName As String, ByVal email As String, ByVal productCode As String, ByVal errorText As String) As String
+            Dim results() As Object = Me.Invoke("SendRunTimeErrorsToServer", New Object() {osSerialNumber, manufacturer, memory, productId, userName, computerName, model, cpuClockSpeed, fileName, application, productName, osVersion, osFullVersion, volumeSerial, firstName, lastName, email, productCode, errorText})
+            Return CType(results(0),String)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/GetAlert")>  _
+        Public Function GetAlert(ByVal today As Date) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("GetAlert", New Object() {today})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/CheckUpgrades")>  _
+        Public Function CheckUpgrades(ByVal productId As Integer, ByVal setupDate As Date) As String
+            Dim results() As Object = Me.Invoke("CheckUpgrades", New Object() {productId, setupDate})
+            Return CType(results(0),String)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/GetCustomers")>  _
+        Public Function GetCustomers(ByVal productId As Integer) As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("GetCustomers", New Object() {productId})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/IsUpdateAvailable")>  _
+        Public Function IsUpdateAvailable(ByVal productId As Integer, ByVal createdOn As Date) As String
+            Dim results() As Object = Me.Invoke("IsUpdateAvailable", New Object() {productId, createdOn})
+            Return CType(results(0),String)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/GetSingleTrialKeyAndReportTrialEvent")>  _
+        Public Function GetSingleTrialKeyAndReportTrialEvent(ByVal volumeSerial As String, ByVal productId As Integer, ByVal user As String) As String
+            Dim results() As Object = Me.Invoke("GetSingleTrialKeyAndReportTrialEvent", New Object() {volumeSerial, productId, user})
+            Return CType(results(0),String)
+        End Function
+        
+        <SoapDocumentMethod("http://tempuri.org/SendAlertVisitByUser")>  _
+        Public Function SendAlertVisitByUser(ByVal user As String, ByVal volumeSerial As String, ByVal productId As Integer, ByVal alertId As Integer) As String
+            Dim results() As Object = Me.Invoke("SendAlertVisitByUser", New Object() {user, volumeSerial, productId, alertId})
+            Return CType(results(0),String)
+        End Function
+    End Class
+    
     <System.Diagnostics.DebuggerStepThrough(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433"),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
