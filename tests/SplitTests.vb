@@ -167,6 +167,7 @@ Public Class SplitTests
             work.btnSplit.PerformClick()
             Assert.Equal({message}, session.Dialogs.Messages)
             Assert.Empty(Outputs(session))
+            Assert.True(pdf.t.Join(2000), "a please-wait box was left open")
         End Using
     End Sub
 End Class
