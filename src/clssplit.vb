@@ -413,7 +413,8 @@ Public Class clsSplit
 
     ''' <summary>
     ''' Public entry for joining files. Each file gives only its pages pdf.pageFrom to pdf.pageTo of
-    ''' the same slot, through a temp file as in splitAndMerge. The message reports the destination path.
+    ''' the same slot, through a temp file as in splitAndMerge. The message reports the destination
+    ''' path.
     ''' </summary>
     Public Sub Merge(ByVal filenames() As String, ByVal destPDFFileName As String)
         Dim tempPDF(filenames.GetUpperBound(0)) As String

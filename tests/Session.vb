@@ -27,6 +27,7 @@ Public Class Session
         Dim first As New Threading.Thread(Sub() Call New Control().CreateControl())
         first.Start()
         first.Join()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Directory.Delete(RunFolder, True)
     End Sub
 
     Public Sub New()
