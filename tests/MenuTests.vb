@@ -25,11 +25,8 @@ Public Class MenuTests
     <Fact>
     Public Sub ShowPreviewTurnsThePreviewsOffAndOnAgain()
         Using session As New Session()
-            Dim work As Form1 = session.Start()
             Dim file As String = session.MakePdf("ten.pdf", 10)
-            work.TabControl.SelectedTab = work.TabMerge
-            session.Dialogs.Answer(Dialogs.FileName(file))
-            work.btnAddFiles.PerformClick()
+            Dim work As Form1 = MergeTests.AddFiles(session, file)
             work.lstFiles.Items(0).Selected = True
             Dim clickList As Action = Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(work.lstFiles, {EventArgs.Empty})
 

@@ -9,7 +9,7 @@ Public Class MergeTests
     ''' <summary>
     ''' Starts the program on the Merge tab and adds each file with Add Files.
     ''' </summary>
-    Private Shared Function AddFiles(ByVal session As Session, ByVal ParamArray files() As String) As Form1
+    Friend Shared Function AddFiles(ByVal session As Session, ByVal ParamArray files() As String) As Form1
         Dim work As Form1 = session.Start()
         work.TabControl.SelectedTab = work.TabMerge
         For Each file As String In files
