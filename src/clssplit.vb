@@ -335,10 +335,11 @@ Public Class clsSplit
                 pageProperty = Nothing
                 ' An empty item, such as one left by a trailing comma, ends the whole run. The
                 ' current group is not merged and no completion message appears.
-                If startPage = "" Then Return
+                If startPage = "" Then t.Abort() : Return
                 ' Only the start of the item is checked here. Exceeding the page count ends the
                 ' whole run.
                 If startPage > pdf.PageCount Then
+                    t.Abort()
                     MessageBox.Show("Page range greater than number of pages in the document")
                     Return
                 End If

@@ -79,15 +79,15 @@ Public Class frmMenu
     End Sub
 
     ''' <summary>
-    ''' The welcome dialog is modal. If it leaves pdf.endProduct set, the menu closes before any
-    ''' work screen is created.
+    ''' The welcome dialog is modal. If it leaves pdf.endProduct set, no work screen is created and
+    ''' the menu closes once Load has returned.
     ''' </summary>
     Private Sub frmMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim frmWel As Welcome2008
         frmWel = New Welcome2008()
         frmWel.ShowDialog()
         If pdf.endProduct Then
-            Me.Close()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         End If
         ' A failure while opening the first screen is ignored, leaving only the empty menu window.

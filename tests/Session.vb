@@ -43,14 +43,21 @@ Public Class Session
         Dim answer As Action(Of Welcome2008) = If(welcome, New Action(Of Welcome2008)(Sub(w) w.btnContinueTrial.PerformClick()))
         Dialogs.Answer(Sub(f) answer(DirectCast(f, Welcome2008)))
         Menu = New frmMenu()
-        Try
-            Menu.Show()
-        Catch ex As ObjectDisposedException When Menu.IsDisposed
-            ' frmMenu closed itself in Load, as the welcome screen told it: under Mono, Show then
-            ' goes on with the disposed form.
-            Return Nothing
-        End Try
+        Menu.Show()
         Return Menu.MdiChildren.OfType(Of Form1)().SingleOrDefault()
+    End Function
+
+    ''' <summary>
+    ''' Runs the program as its StartupObject does, until it ends: for a welcome screen that ends
+    ''' it. Returns the number of work screens that frmMenu opened in Load.
+    ''' </summary>
+    Public Function Run(ByVal welcome As Action(Of Welcome2008)) As Integer
+        Dialogs.Answer(Sub(f) welcome(DirectCast(f, Welcome2008)))
+        Menu = New frmMenu()
+        Dim opened As Integer = -1
+        AddHandler Menu.Load, Sub() opened = Menu.MdiChildren.Length
+        Application.Run(Menu)
+        Return opened
     End Function
 
     ''' <summary>
@@ -80,7 +87,7 @@ Public Class Session
     Public Sub Dispose() Implements IDisposable.Dispose
         Dialogs.Dispose()
         If Menu IsNot Nothing Then Menu.Dispose()
-        ' A split that stopped early leaves its please-wait box open.
+        ' A test that failed may leave the please-wait box open.
         If pdf.t IsNot Nothing Then
             pdf.t.Abort()
             pdf.t.Join()

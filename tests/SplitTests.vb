@@ -97,6 +97,7 @@ Public Class SplitTests
             SplitBySpec(Browse(session), spec)
             Assert.Empty(Outputs(session))
             Assert.Equal(If(message Is Nothing, {}, {message}), session.Dialogs.Messages)
+            Assert.True(pdf.t.Join(5000), "the please-wait box is still open")
         End Using
     End Sub
 

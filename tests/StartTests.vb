@@ -40,15 +40,15 @@ Public Class StartTests
             session.Start()
             Call New LicenseKeyManagement().StoreExpirationDateForTrialVersion(Date.Now.AddDays(-1), "61")
             Dim shown As String = Nothing, canContinue As Boolean = True
-            Dim work As Form1 = session.Start(Sub(w)
-                                                  shown = w.lblexp.Text
-                                                  canContinue = w.btnContinueTrial.Enabled
-                                                  w.btnContinueTrial.PerformClick()
-                                                  w.btnclose.PerformClick()
-                                              End Sub)
+            Dim opened As Integer = session.Run(Sub(w)
+                                                    shown = w.lblexp.Text
+                                                    canContinue = w.btnContinueTrial.Enabled
+                                                    w.btnContinueTrial.PerformClick()
+                                                    w.btnclose.PerformClick()
+                                                End Sub)
             Assert.Equal("Product Expired", shown)
             Assert.False(canContinue)
-            Assert.Null(work)
+            Assert.Equal(0, opened)
             Assert.True(session.Menu.IsDisposed)
         End Using
     End Sub
@@ -59,11 +59,11 @@ Public Class StartTests
             session.Start()
             Call New LicenseKeyManagement().WriteLastAccessDate("61", Date.Now.AddDays(1))
             Dim shown As String = Nothing, canContinue As Boolean = True
-            session.Start(Sub(w)
-                              shown = w.lblexp.Text
-                              canContinue = w.btnContinueTrial.Enabled
-                              w.btnclose.PerformClick()
-                          End Sub)
+            session.Run(Sub(w)
+                            shown = w.lblexp.Text
+                            canContinue = w.btnContinueTrial.Enabled
+                            w.btnclose.PerformClick()
+                        End Sub)
             Assert.Equal("Clock was moved back, Access to Trial version denied", shown)
             Assert.False(canContinue)
         End Using
