@@ -35,8 +35,8 @@ Public Class Form1
 
 #Region "Merge Methods"
     ''' <summary>
-    ''' Reads each PDF to learn its page count and appends it with its whole range selected. Any
-    ''' exception ends the loop, leaving the files read so far in the list.
+    ''' Reads each PDF to learn its page count and appends it with its whole range selected. A file
+    ''' that cannot be read is left out, its slot freed, and the remaining files are still added.
     ''' </summary>
     Private Sub loadList(ByVal fileNames() As String)
         ' Approve fiel selected for addition to the merge list
@@ -50,7 +50,12 @@ Public Class Form1
             ' stay compacted as refreshList leaves them.
             For T = (fileNames.Length - 1) To 0 Step -1
                 pdf.filename(AddFileCounter) = fileNames(T)
-                theDoc.Read(pdf.filename(AddFileCounter))
+                Try
+                    theDoc.Read(pdf.filename(AddFileCounter))
+                Catch ex As Exception
+                    pdf.filename(AddFileCounter) = ""
+                    Continue For
+                End Try
                 pdf.pageFrom(AddFileCounter) = 1
 
                 'use data from document to fill in arraies
@@ -208,8 +213,8 @@ Public Class Form1
                     txtpagerange.Text = ""
                     txtbasefile.Text = ""
                     txtDestination.Text = ""
-                    btnSplit.Enabled = True
-                    btnSplview.Enabled = True
+                    btnSplit.Enabled = False
+                    btnSplview.Enabled = False
                     sourceFilePath = .FileName
                     txtFileName.Text = sourceFilePath
 
@@ -222,14 +227,15 @@ Public Class Form1
 
                     theDoc.Read(sourceFilePath)
                     totalPage = theDoc.PageCount
+                    theDoc.Clear()
                     theDoc = Nothing
 
                     ' More than one tab means an earlier Split and View added result tabs; they
-                    ' are removed before the first tab is reused for the new file.
+                    ' are removed, then the source tab is replaced by one for the new file.
                     If TabPDFPreview.TabCount > 1 Then
                         removePreFile()
                         TabPDFPreview.TabPages.RemoveAt(0)
-                        TabPDFPreview.TabPages(0).Text = sourceFileName
+                        TabPDFPreview.TabPages.Add(New Windows.Forms.TabPage(sourceFileName))
                     Else
                         TabPDFPreview.TabPages.RemoveAt(0)
                         TabPDFPreview.TabPages.Add(New Windows.Forms.TabPage(sourceFileName))
@@ -627,21 +633,19 @@ Public Class Form1
 
     ''' <summary>
     ''' Clears every used pdf.splitFileNames slot and removes a result tab for each, so the next
-    ''' Split and View adds tabs from an empty name list. A failed tab removal is ignored so the
-    ''' names are still cleared.
+    ''' Split and View adds tabs from an empty name list. The result tabs follow the source tab, so
+    ''' each is removed at index 1. A failed tab removal is ignored so the names are still cleared.
     ''' </summary>
     Private Sub removePreFile()
-        Dim order As Integer = 0
         For i As Integer = 0 To pdf.splitFileNames.GetUpperBound(0) Step 1
             If pdf.splitFileNames(i) <> "" Then
 
                 Try
-                    TabPDFPreview.TabPages.RemoveAt(order)
+                    TabPDFPreview.TabPages.RemoveAt(1)
                 Catch ex As Exception
 
                 End Try
                 pdf.splitFileNames(i) = ""
-                order += 1
             End If
         Next i
     End Sub

@@ -72,7 +72,7 @@ Partial Class Form11
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form11))
         Me.OFD = New System.Windows.Forms.OpenFileDialog
         Me.SFD = New System.Windows.Forms.SaveFileDialog
         Me.TabSplit = New System.Windows.Forms.TabPage

@@ -65,11 +65,16 @@ Partial Public Class Form11
         Dim temp(45000) As String
         Try
             Dim doc As New Doc
-            ' One Doc is reused for every read. If any read throws, the loop ends without a
-            ' message, and files added before it stay in the list.
+            ' One Doc is reused for every read. A file that cannot be read is left out, its slot
+            ' freed, and the remaining files are still added.
             For i = fileNames.Length - 1 To 0 Step -1
                 pdf.filename(AddFileCounter) = fileNames(i)
-                doc.Read(pdf.filename(AddFileCounter))
+                Try
+                    doc.Read(pdf.filename(AddFileCounter))
+                Catch ex As Exception
+                    pdf.filename(AddFileCounter) = ""
+                    Continue For
+                End Try
                 pdf.pageFrom(AddFileCounter) = 1
                 pdf.totalPages(AddFileCounter) = doc.PageCount
 
@@ -195,8 +200,8 @@ Partial Public Class Form11
                     txtpagerange.Text = ""
                     txtbasefile.Text = ""
                     txtDestination.Text = ""
-                    btnSplit.Enabled = True
-                    btnSplview.Enabled = True
+                    btnSplit.Enabled = False
+                    btnSplview.Enabled = False
 
                     sourceFilePath = .FileName
                     txtFileName.Text = sourceFilePath
@@ -211,14 +216,16 @@ Partial Public Class Form11
 
                     Doc.Read(sourceFilePath)
                     totalPage = Doc.PageCount
+                    Doc.Clear()
                     Doc = Nothing
                     ' More than one tab means previews from an earlier Split and View are still
-                    ' shown. They are removed before the first tab is relabelled for the new file.
+                    ' shown. They are removed, then the source tab is replaced by one for the new
+                    ' file.
                     If TabPDFPreview.TabCount > 1 Then
 
                         Call removePreFile()
                         TabPDFPreview.TabPages.RemoveAt(0)
-                        TabPDFPreview.TabPages.Item(0).Text = sourceFileName
+                        TabPDFPreview.TabPages.Add(New TabPage(sourceFileName))
 
                     Else
 
@@ -269,11 +276,10 @@ Partial Public Class Form11
 
     Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
 
-        ' The thread is kept in pdf.t rather than a local variable.
-        pdf.t = New Thread(AddressOf BackgroundProcess)
-        pdf.t.Start()
-
         If checkTextFields() Then
+            ' The thread is kept in pdf.t rather than a local variable.
+            pdf.t = New Thread(AddressOf BackgroundProcess)
+            pdf.t.Start()
             Dim spl As New clsSplit
             Dim outfilename As String
 
@@ -600,8 +606,8 @@ Partial Public Class Form11
                         Dim tPage As New TabPage(pdf.splitFileNames(i))
                         TabPDFPreview.Controls.Add(tPage)
                     End If
-                    showPreviewSplit(pdf.splitFilePath(0))
                 Next
+                showPreviewSplit(pdf.splitFilePath(0))
             End If
             btncancel.Enabled = True
             splitAndView = True
@@ -609,25 +615,24 @@ Partial Public Class Form11
     End Sub
 
     ''' <summary>
-    ''' Clearing splitFileNames makes the next Split and View start with no leftover tabs.
+    ''' Clearing splitFileNames makes the next Split and View start with no leftover tabs. The
+    ''' result tabs follow the source tab, so each is removed at index 1.
     ''' </summary>
     Private Sub removePreFile()
         Dim i As Integer
-        Dim k As Integer = 0
         For i = 0 To pdf.splitFileNames.GetUpperBound(0)
             If pdf.splitFileNames(i) <> "" Then
                 Try
-                    TabPDFPreview.TabPages.RemoveAt(k)
+                    TabPDFPreview.TabPages.RemoveAt(1)
                 Catch ex As Exception
                 End Try
                 pdf.splitFileNames(i) = ""
-                k += 1
             End If
         Next
     End Sub
 
     Private Sub lstFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstFiles.Click
-        If Me.lstFiles.SelectedItems.Count < 0 Then Return
+        If Me.lstFiles.SelectedItems.Count = 0 Then Return
         If Me.lstFiles.SelectedItems(0).Index >= 0 Then
             showPreviewMerge(pdf.filename(Me.lstFiles.SelectedItems(0).Index))
         End If

@@ -249,7 +249,7 @@ Public Class LicenseDNAform
 
     Private Sub LicenseDNAform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim appPath As String = ApplicationPath() + "\"
-        ProductLogo.Image = Image.FromFile(appPath & "pdfsplitter.gif")
+        ProductLogo.Image = Image.FromFile(appPath & imagename)
         Dim sketchikey As String = objLicenseDNADLL.Encrypt("22|61|ALL|Trial|9|0|0")
         Try
             FillAlertGrid()

@@ -232,7 +232,7 @@ Public Class Welcome2008
     Private Sub Welcome2008_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim strimagepath As String = ApplicationPath() & Path.DirectorySeparatorChar
-            ProductLogo.Image = Image.FromFile(strimagepath + "pdfsplitter.gif")
+            ProductLogo.Image = Image.FromFile(strimagepath + imagename)
             lblProductname.Text = sproductname
             lblcopyright.Text = copyright
             Dim sValue As String

@@ -30,7 +30,7 @@ Public Class Welcome2008_2
         Dim strTempFile As String = Me.ApplicationPath() & "\"
 
         ' Throws if the file is missing, and keeps the file locked while the image is shown.
-        ProductLogo.Image = Image.FromFile(strTempFile & "pdfsplitter.gif")
+        ProductLogo.Image = Image.FromFile(strTempFile & imagename)
 
         lblProductname.Text = sproductname
         lblcopyright.Text = copyright

@@ -128,6 +128,10 @@ Public Class clsSplit
             End If
         Next
         desPdf.Save(PDFDestinationFile)
+        desPdf.Clear()
+        pdf.Clear()
+        desPdf = Nothing
+        pdf = Nothing
     End Sub
 
     ''' <summary>
@@ -228,9 +232,9 @@ Public Class clsSplit
             splitPDF.Append(splitToSingle(sourcePDF, i))
             If j = PageN Then
                 numOfOutputFiles = numOfOutputFiles + 1
-                ' Collapsing "\\" stops a destination path that already ends in a backslash from
-                ' producing a doubled separator.
-                desPdfFilePath = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & numOfOutputFiles & ".pdf", "\\", "\")
+                ' Trimming a trailing backslash stops a destination path that already ends in one
+                ' from producing a doubled separator; a leading "\\" of a network share stays.
+                desPdfFilePath = PDFDestinationPath.TrimEnd("\"c) & "\" & DestPDFFileName & "_" & numOfOutputFiles & ".pdf"
                 ' Slot numOfOutputFiles - 1 keeps the lists zero-based while file numbers start at
                 ' 1.
                 splitFileNames(numOfOutputFiles - 1) = DestPDFFileName & "_" & numOfOutputFiles & ".pdf"
@@ -243,7 +247,7 @@ Public Class clsSplit
         Next
         ' Leftover pages, fewer than PageN, form one last, shorter file.
         If j <> 0 Then
-            desPdfFilePath = Replace(PDFDestinationPath & "\" & DestPDFFileName & "_" & numOfOutputFiles + 1 & ".pdf", "\\", "\")
+            desPdfFilePath = PDFDestinationPath.TrimEnd("\"c) & "\" & DestPDFFileName & "_" & numOfOutputFiles + 1 & ".pdf"
             splitFileNames(numOfOutputFiles) = DestPDFFileName & "_" & numOfOutputFiles + 1 & ".pdf"
             splitFilePath(numOfOutputFiles) = desPdfFilePath
             splitPDF.Save(desPdfFilePath)
@@ -393,7 +397,7 @@ Public Class clsSplit
                 End If
             Next
             ' Output files are numbered from 0 by group, unlike splitByNPages, which starts at 1.
-            desPdfFile = Replace(desPDFFilePath & "\" & destPDFFileName & "_" & index & ".pdf", "\\", "\")
+            desPdfFile = desPDFFilePath.TrimEnd("\"c) & "\" & destPDFFileName & "_" & index & ".pdf"
             mergeFiles(tempPDF, desPdfFile)
             fso = CreateObject("Scripting.FileSystemObject")
             ' Temps are deleted only after the merge has read them. True also removes read-only

@@ -47,6 +47,11 @@ Public Class frmSelectMargeOpt
             txtend.Focus()
             Exit Sub
         End If
+        If Val(txtstart.Text) > Val(txtend.Text) Then
+            MsgBox("Start page cannot bigger then End page", MsgBoxStyle.Exclamation, "ERROR")
+            txtstart.Focus()
+            Exit Sub
+        End If
 
         ' The pdf arrays change only here. Cancel leaves them as they were.
         pdf.pageTo(ID) = CInt(Val(txtend.Text))
@@ -88,6 +93,7 @@ Public Class frmSelectMargeOpt
     Public Sub New()
 
         MyBase.New()
+        InitializeComponent()
 
     End Sub
 

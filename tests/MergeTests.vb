@@ -40,10 +40,13 @@ Public Class MergeTests
             Dim folder As String = Directory.CreateDirectory(Path.Combine(session.Folder, "more")).FullName
             File.Move(session.MakePdf("five.pdf", 5), Path.Combine(folder, "five.pdf"))
             File.WriteAllText(Path.Combine(folder, "notes.txt"), "not a PDF")
+            File.WriteAllText(Path.Combine(folder, "broken.pdf"), "not a PDF")
             session.Dialogs.Answer(Dialogs.Folder(folder))
             work.btnAddFolder.PerformClick()
+            ' The unreadable file is left out, whatever its place, and leaves no slot behind.
             Assert.Equal({"(1-10/10) ten.pdf", "(1-5/5) five.pdf"}, Listed(work))
             Assert.Equal(Path.Combine(folder, "five.pdf"), Path.GetFullPath(pdf.filename(1).Replace("\", "/")))
+            Assert.True(String.IsNullOrEmpty(pdf.filename(2)))
         End Using
     End Sub
 
@@ -90,15 +93,15 @@ Public Class MergeTests
     End Sub
 
     <Fact>
-    Public Sub EditRefusesAnEmptyZeroOrTooLargePage()
+    Public Sub EditRefusesAnEmptyZeroTooLargeOrInvertedPage()
         Using session As New Session()
             Dim work As Form1 = AddFiles(session, session.MakePdf("ten.pdf", 10))
             work.lstFiles.Items(0).Selected = True
-            session.Dialogs.Answer(Range("", "3"), Range("0", "3"), Range("11", "3"), Range("2", ""), Range("2", "11"),
+            session.Dialogs.Answer(Range("", "3"), Range("0", "3"), Range("11", "3"), Range("2", ""), Range("2", "11"), Range("5", "3"),
                                    Sub(f) DirectCast(f, frmSelectMargeOpt).btnCancel.PerformClick())
             work.btnEdit.PerformClick()
             Assert.Equal({"Empty Start page no", "Empty Start page no", "Start page cannot bigger then total Pages",
-                          "Empty End page No", "End  page cannot bigger then total Pages"}, session.Dialogs.Messages)
+                          "Empty End page No", "End  page cannot bigger then total Pages", "Start page cannot bigger then End page"}, session.Dialogs.Messages)
             Assert.Equal({"(1-10/10) ten.pdf"}, Listed(work))
         End Using
     End Sub

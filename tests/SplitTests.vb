@@ -105,15 +105,29 @@ Public Class SplitTests
     Public Sub SplitAndViewAddsATabPerPartAndPreviewsTheChosenOne()
         Using session As New Session()
             Dim work As Form1 = Browse(session)
+            Dim source As String = Path.Combine(session.Folder, "ten.pdf")
+            ' The source folder written as a network share, "\\tmp/...": its leading "\\" stays.
+            work.txtDestination.Text = "\\" & session.Folder.TrimStart("/"c)
             work.txtpage.Text = "5"
             work.btnSplview.PerformClick()
-            Dim first As String = Path.Combine(session.Folder, "ten_1.pdf")
             Assert.Equal({"ten.pdf", "ten_1.pdf", "ten_2.pdf"}, work.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
-            Assert.Equal(first, Path.GetFullPath(work.pdfPreview.Text.Replace("\", "/")))
+            Assert.Equal(work.txtDestination.Text & "\ten_1.pdf", work.pdfPreview.Text)
             work.TabPDFPreview.SelectedIndex = 2
             Assert.Equal(Path.Combine(session.Folder, "ten_2.pdf"), Path.GetFullPath(work.pdfPreview.Text.Replace("\", "/")))
             work.TabPDFPreview.SelectedIndex = 0
-            Assert.Equal(Path.Combine(session.Folder, "ten.pdf"), work.pdfPreview.Text)
+            Assert.Equal(source, work.pdfPreview.Text)
+
+            ' Browsing again removes the result tabs, two and then three, and shows the source alone.
+            For Each every As String In {"4", ""}
+                session.Dialogs.Answer(Dialogs.FileName(source))
+                work.btnBrowseFile.PerformClick()
+                Assert.Equal({"ten.pdf"}, work.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
+                Assert.Equal(source, work.pdfPreview.Text)
+                work.chkusername.Checked = True
+                work.txtpage.Text = every
+                If every <> "" Then work.btnSplview.PerformClick()
+            Next
+            Assert.Equal({Done, Done}, session.Dialogs.Messages)
         End Using
     End Sub
 
