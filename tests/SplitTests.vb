@@ -110,7 +110,8 @@ Public Class SplitTests
             work.txtDestination.Text = "\\" & session.Folder.TrimStart("/"c)
             work.txtpage.Text = "5"
             work.btnSplview.PerformClick()
-            Assert.Equal({"ten.pdf", "ten_1.pdf", "ten_2.pdf"}, work.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
+            Dim tabs As Func(Of String()) = Function() work.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text).ToArray()
+            Assert.Equal({"ten.pdf", "ten_1.pdf", "ten_2.pdf"}, tabs())
             Assert.Equal(work.txtDestination.Text & "\ten_1.pdf", work.pdfPreview.Text)
             work.TabPDFPreview.SelectedIndex = 2
             Assert.Equal(Path.Combine(session.Folder, "ten_2.pdf"), Path.GetFullPath(work.pdfPreview.Text.Replace("\", "/")))
@@ -118,15 +119,17 @@ Public Class SplitTests
             Assert.Equal(source, work.pdfPreview.Text)
 
             ' Browsing again removes the result tabs, two and then three, and shows the source alone.
-            For Each every As String In {"4", ""}
-                session.Dialogs.Answer(Dialogs.FileName(source))
-                work.btnBrowseFile.PerformClick()
-                Assert.Equal({"ten.pdf"}, work.TabPDFPreview.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text))
-                Assert.Equal(source, work.pdfPreview.Text)
-                work.chkusername.Checked = True
-                work.txtpage.Text = every
-                If every <> "" Then work.btnSplview.PerformClick()
-            Next
+            Dim browseAgain As Action = Sub()
+                                            session.Dialogs.Answer(Dialogs.FileName(source))
+                                            work.btnBrowseFile.PerformClick()
+                                            Assert.Equal({"ten.pdf"}, tabs())
+                                            Assert.Equal(source, work.pdfPreview.Text)
+                                        End Sub
+            browseAgain()
+            work.chkusername.Checked = True
+            work.txtpage.Text = "4"
+            work.btnSplview.PerformClick()
+            browseAgain()
             Assert.Equal({Done, Done}, session.Dialogs.Messages)
         End Using
     End Sub
