@@ -270,8 +270,8 @@ Public Class Form1
     ''' split runs on the UI thread.
     ''' </summary>
     Private Sub BackgroundProcess()
-        Dim t As New pleasewait()
-        t.ShowDialog()
+        Dim waitBox As New pleasewait()
+        waitBox.ShowDialog()
     End Sub
 
     Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
@@ -296,8 +296,8 @@ Public Class Form1
         End If
 
         If checkTextFields() = True Then
-            pdf.t = New System.Threading.Thread(AddressOf BackgroundProcess)
-            pdf.t.Start()
+            pdf.pleaseWaitThread = New System.Threading.Thread(AddressOf BackgroundProcess)
+            pdf.pleaseWaitThread.Start()
             Dim s As New clsSplit
             Dim tempoutputfilename As String
             ' Replace is case-sensitive and removes every ".pdf": "report.pdf" becomes "report",

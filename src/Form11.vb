@@ -277,9 +277,9 @@ Partial Public Class Form11
     Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
 
         If checkTextFields() Then
-            ' The thread is kept in pdf.t rather than a local variable.
-            pdf.t = New Thread(AddressOf BackgroundProcess)
-            pdf.t.Start()
+            ' The thread is kept in pdf.pleaseWaitThread rather than a local variable.
+            pdf.pleaseWaitThread = New Thread(AddressOf BackgroundProcess)
+            pdf.pleaseWaitThread.Start()
             Dim spl As New clsSplit
             Dim outfilename As String
 

@@ -60,8 +60,8 @@ Public Class Welcome2008
         f.ShowDialog()
     End Sub
     Private Sub btnContinueTrial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContinueTrial.Click
-        pdf.t = New Thread(AddressOf BackgroundProcess)
-        pdf.t.Start()
+        pdf.pleaseWaitThread = New Thread(AddressOf BackgroundProcess)
+        pdf.pleaseWaitThread.Start()
         Try
             istrial = True
             pdf.endProduct = False
@@ -80,7 +80,7 @@ Public Class Welcome2008
             objLicenseDNADLL.WriteLastAccessDate(productId, Date.Now)
             OKToClose = True
             Me.Close()
-            pdf.t.Abort()
+            pdf.pleaseWaitThread.Abort()
         Catch ex As Exception
             WriteFile(ex)
         End Try

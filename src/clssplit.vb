@@ -258,7 +258,7 @@ Public Class clsSplit
 
         splitPDF = Nothing
         sourcePDF = Nothing
-        t.Abort()
+        pleaseWaitThread.Abort()
         MsgBox("File processing complete successfully.")
     End Sub
 
@@ -339,11 +339,11 @@ Public Class clsSplit
                 pageProperty = Nothing
                 ' An empty item, such as one left by a trailing comma, ends the whole run. The
                 ' current group is not merged and no completion message appears.
-                If startPage = "" Then t.Abort() : Return
+                If startPage = "" Then pleaseWaitThread.Abort() : Return
                 ' Only the start of the item is checked here. Exceeding the page count ends the
                 ' whole run.
                 If startPage > pdf.PageCount Then
-                    t.Abort()
+                    pleaseWaitThread.Abort()
                     MessageBox.Show("Page range greater than number of pages in the document")
                     Return
                 End If
@@ -412,7 +412,7 @@ Public Class clsSplit
             splitFilePath(index) = desPdfFile
             tempPDF = Nothing
         Next
-        t.Abort()
+        pleaseWaitThread.Abort()
         MsgBox("File processing complete successfully.")
     End Sub
 

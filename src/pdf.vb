@@ -15,7 +15,7 @@ Public Module pdf
     Public splitFileNames(45000) As String
     Public splitFilePath(45000) As String
 
-    Public t As Thread
+    Public pleaseWaitThread As Thread
     ''' <summary>
     ''' Follows View > Show Preview, which starts ticked.
     ''' </summary>

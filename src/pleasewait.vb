@@ -1,6 +1,6 @@
 ''' <summary>
-''' The "Please wait" box that Continue Trial and Split show on a worker thread, pdf.t, while
-''' they work; they end that thread with Abort.
+''' The "Please wait" box that Continue Trial and Split show on a worker thread,
+''' pdf.pleaseWaitThread, while they work; they end that thread with Abort.
 ''' </summary>
 Public Class pleasewait
 

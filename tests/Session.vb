@@ -88,9 +88,9 @@ Public Class Session
         Dialogs.Dispose()
         If Menu IsNot Nothing Then Menu.Dispose()
         ' A test that failed may leave the please-wait box open.
-        If pdf.t IsNot Nothing Then
-            pdf.t.Abort()
-            pdf.t.Join()
+        If pdf.pleaseWaitThread IsNot Nothing Then
+            pdf.pleaseWaitThread.Abort()
+            pdf.pleaseWaitThread.Join()
         End If
         For Each list As Array In New Array() {pdf.filename, pdf.totalPages, pdf.pageFrom, pdf.pageTo, pdf.splitFileNames, pdf.splitFilePath}
             Array.Clear(list, 0, list.Length)

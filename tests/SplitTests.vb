@@ -56,7 +56,7 @@ Public Class SplitTests
             Assert.Equal({5, 6, 7, 8}, Session.Pages(Path.Combine(session.Folder, "ten_2.pdf")))
             Assert.Equal({9, 10}, Session.Pages(Path.Combine(session.Folder, "ten_3.pdf")))
             Assert.Equal({Done}, session.Dialogs.Messages)
-            Assert.True(pdf.t.Join(5000), "the please-wait box is still open")
+            Assert.True(pdf.pleaseWaitThread.Join(5000), "the please-wait box is still open")
         End Using
     End Sub
 
@@ -70,7 +70,7 @@ Public Class SplitTests
             Assert.Equal({5, 4, 3, 9, 10}, Session.Pages(Path.Combine(session.Folder, "ten_2.pdf")))
             Assert.Equal({Done}, session.Dialogs.Messages)
             Assert.Empty(Directory.GetFiles(".", "temp*.pdf"))
-            Assert.True(pdf.t.Join(5000), "the please-wait box is still open")
+            Assert.True(pdf.pleaseWaitThread.Join(5000), "the please-wait box is still open")
         End Using
     End Sub
 
@@ -97,7 +97,7 @@ Public Class SplitTests
             SplitBySpec(Browse(session), spec)
             Assert.Empty(Outputs(session))
             Assert.Equal(If(message Is Nothing, {}, {message}), session.Dialogs.Messages)
-            Assert.True(pdf.t.Join(5000), "the please-wait box is still open")
+            Assert.True(pdf.pleaseWaitThread.Join(5000), "the please-wait box is still open")
         End Using
     End Sub
 
@@ -185,7 +185,7 @@ Public Class SplitTests
             work.btnSplit.PerformClick()
             Assert.Equal({message}, session.Dialogs.Messages)
             Assert.Empty(Outputs(session))
-            Assert.True(pdf.t.Join(2000), "a please-wait box was left open")
+            Assert.True(pdf.pleaseWaitThread.Join(2000), "a please-wait box was left open")
         End Using
     End Sub
 End Class

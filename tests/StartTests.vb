@@ -16,7 +16,7 @@ Public Class StartTests
                                               End Sub)
             Assert.Equal("Free Trial Period Expires In: 9 days", shown)
             Assert.Same(work.TabSplit, work.TabControl.SelectedTab)
-            Assert.True(pdf.t.Join(5000), "the please-wait box is still open")
+            Assert.True(pdf.pleaseWaitThread.Join(5000), "the please-wait box is still open")
             Assert.True(New LicenseKeyManagement().CheckIfTrialKeyWasRegistered("61"))
         End Using
     End Sub
