@@ -5,7 +5,7 @@ Imports System.Math
 Public Class clsSplit
     Const fileSeparator As String = ";"
     Const pageSeparator As String = ","
-    Const pageRangeIndecator As String = "-"
+    Const pageRangeIndicator As String = "-"
     Const oddSign As String = "odd"
     Const evenSign As String = "even"
     Const pageNumError As String = "Input Error in page number"
@@ -302,7 +302,7 @@ Public Class clsSplit
     ''' within a group on ",", and an item is "n", "a-b", "a-b even" or "a-b odd". Example:
     ''' "1-3,5;2-10 odd" writes _0.pdf with pages 1, 2, 3, 5 and _1.pdf with pages 3, 5, 7, 9.
     ''' </summary>
-    Public Sub splitAndMerge(ByVal txtPageFileSeparator As String, _
+    Public Sub splitAndMerge(ByVal pageSpecification As String, _
                              ByVal sourcePDFFile As String, _
                              ByVal desPDFFilePath As String, _
                              ByVal destPDFFileName As String)
@@ -312,31 +312,29 @@ Public Class clsSplit
         Dim fso As Object
         Dim pdf As WebSupergoo.ABCpdf7.Doc = New WebSupergoo.ABCpdf7.Doc()
         pdf.Read(sourcePDFFile)
-        Dim fileSeparator() As String
-        Dim pageProperties() As String
+        Dim fileGroups() As String
+        Dim groupItems() As String
         Dim index As Integer
-        Dim pageNumber As Integer
+        Dim itemIndex As Integer
         Dim i As Integer
-        ' The local array named fileSeparator hides the constant of the same name. The literal
-        ' characters used here match the constants.
-        fileSeparator = txtPageFileSeparator.Split(";")
-        For index = 0 To fileSeparator.GetUpperBound(0)
+        fileGroups = pageSpecification.Split(fileSeparator)
+        For index = 0 To fileGroups.GetUpperBound(0)
             ' Slot n holds the temp file for item n of the group. Slots left empty are skipped by
             ' the merge.
             Dim tempPDF(45000) As String
-            pageProperties = fileSeparator(index).Split(",")
-            For pageNumber = 0 To pageProperties.GetUpperBound(0)
-                Dim pageProperty() As String
-                pageProperty = pageProperties(pageNumber).Split("-")
+            groupItems = fileGroups(index).Split(pageSeparator)
+            For itemIndex = 0 To groupItems.GetUpperBound(0)
+                Dim itemBounds() As String
+                itemBounds = groupItems(itemIndex).Split(pageRangeIndicator)
                 ' With no "-" the item is a single page.
-                If pageProperty.GetUpperBound(0) = 0 Then
-                    startPage = pageProperty(0)
+                If itemBounds.GetUpperBound(0) = 0 Then
+                    startPage = itemBounds(0)
                     endPage = startPage
                 Else
-                    startPage = pageProperty(0)
-                    endPage = pageProperty(1)
+                    startPage = itemBounds(0)
+                    endPage = itemBounds(1)
                 End If
-                pageProperty = Nothing
+                itemBounds = Nothing
                 ' An empty item, such as one left by a trailing comma, ends the whole run. The
                 ' current group is not merged and no completion message appears.
                 If startPage = "" Then pleaseWaitThread.Abort() : Return
@@ -353,8 +351,8 @@ Public Class clsSplit
                     Try
                         ' Temp names are relative, so the files land in the current directory and
                         ' the same names are reused by every group.
-                        tempPDF(pageNumber) = "temp" & pageNumber & ".pdf"
-                        singlePageSplit(sourcePDFFile, tempPDF(pageNumber), startPage)
+                        tempPDF(itemIndex) = "temp" & itemIndex & ".pdf"
+                        singlePageSplit(sourcePDFFile, tempPDF(itemIndex), startPage)
                     Catch ex As Exception
                         MsgBox(pageNumError)
                     End Try
@@ -362,16 +360,16 @@ Public Class clsSplit
                     If Val(endPage) < Val(startPage) Then
                         'Call the Split for reverse split
                         Try
-                            tempPDF(pageNumber) = "temp" & pageNumber & ".pdf"
-                            reverseSplit(sourcePDFFile, tempPDF(pageNumber), startPage, endPage)
+                            tempPDF(itemIndex) = "temp" & itemIndex & ".pdf"
+                            reverseSplit(sourcePDFFile, tempPDF(itemIndex), startPage, endPage)
                         Catch ex As Exception
                             MsgBox(pageNumError)
                         End Try
                     Else
                         'Call the Split for normal split
                         Try
-                            tempPDF(pageNumber) = "temp" & pageNumber & ".pdf"
-                            normalSplit(sourcePDFFile, tempPDF(pageNumber), startPage, endPage)
+                            tempPDF(itemIndex) = "temp" & itemIndex & ".pdf"
+                            normalSplit(sourcePDFFile, tempPDF(itemIndex), startPage, endPage)
                         Catch ex As Exception
                             MsgBox(pageNumError)
                         End Try
@@ -380,8 +378,8 @@ Public Class clsSplit
                     endPage = endPage.Replace(evenSign, "").Trim()
                     'Call the Split for even page split
                     Try
-                        tempPDF(pageNumber) = "temp" & pageNumber & ".pdf"
-                        evenSplit(sourcePDFFile, tempPDF(pageNumber), startPage, endPage)
+                        tempPDF(itemIndex) = "temp" & itemIndex & ".pdf"
+                        evenSplit(sourcePDFFile, tempPDF(itemIndex), startPage, endPage)
                     Catch ex As Exception
                         MsgBox(pageNumError)
                     End Try
@@ -389,8 +387,8 @@ Public Class clsSplit
                     endPage = endPage.Replace(oddSign, "").Trim()
                     'Call the Split for odd page split
                     Try
-                        tempPDF(pageNumber) = "temp" & pageNumber & ".pdf"
-                        oddSplit(sourcePDFFile, tempPDF(pageNumber), startPage, endPage)
+                        tempPDF(itemIndex) = "temp" & itemIndex & ".pdf"
+                        oddSplit(sourcePDFFile, tempPDF(itemIndex), startPage, endPage)
                     Catch ex As Exception
                         MsgBox(pageNumError)
                     End Try
