@@ -1,6 +1,5 @@
 Imports WebSupergoo.ABCpdf7
 Imports System.Windows.Forms
-Imports System.Math
 
 Public Class clsSplit
     Const fileSeparator As String = ";"
@@ -87,7 +86,6 @@ Public Class clsSplit
         desPdf = New WebSupergoo.ABCpdf7.Doc()
         desPdf.MediaBox.String = pdf.MediaBox.String
         desPdf.Rect.String = pdf.MediaBox.String
-        i = pCount
         ' Returning here writes no temp file, so the merge step cannot read this item and leaves
         ' it out.
         If lastPage > pCount Then
@@ -176,8 +174,6 @@ Public Class clsSplit
         Dim pdf As WebSupergoo.ABCpdf7.Doc = New WebSupergoo.ABCpdf7.Doc()
         pdf.Read(PDFSourceFile)
         Dim pageCount As Integer = pdf.PageCount
-        Dim pageHeight As Long
-        Dim pageWidth As Long
 
         ' This check and its early return keep a page number beyond the end from reaching the
         ' loop.
@@ -189,9 +185,6 @@ Public Class clsSplit
         desPdf = New WebSupergoo.ABCpdf7.Doc()
         desPdf.MediaBox.String = pdf.MediaBox.String
         desPdf.Rect.String = pdf.MediaBox.String
-
-        pageHeight = pdf.MediaBox.Height
-        pageWidth = pdf.MediaBox.Width
         For i = 1 To pageCount
             If i = PageNo Then
                 desPdf.Append(splitToSingle(pdf, i))
@@ -270,8 +263,6 @@ Public Class clsSplit
         Dim srcDoc As WebSupergoo.ABCpdf7.Doc = New WebSupergoo.ABCpdf7.Doc()
         Dim mergePDF As WebSupergoo.ABCpdf7.Doc = New WebSupergoo.ABCpdf7.Doc()
         Dim i As Integer
-        Dim fso As Object
-        fso = CreateObject("Scripting.FileSystemObject")
         For i = 0 To PDFSourceFiles.GetUpperBound(0)
             If PDFSourceFiles(i) <> "" Then
                 Try

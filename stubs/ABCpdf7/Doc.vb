@@ -92,18 +92,6 @@ Namespace WebSupergoo.ABCpdf7
                 left = parts(0) : bottom = parts(1) : right = parts(2) : top = parts(3)
             End Set
         End Property
-
-        Public ReadOnly Property Width() As Double
-            Get
-                Return right - left
-            End Get
-        End Property
-
-        Public ReadOnly Property Height() As Double
-            Get
-                Return top - bottom
-            End Get
-        End Property
     End Class
 
     ''' <summary>
