@@ -42,7 +42,6 @@ Public Class Form1
         ' Approve fiel selected for addition to the merge list
         Try
             Dim theDoc As New WebSupergoo.ABCpdf7.Doc
-            Dim names(45000) As String
             Dim T As Integer
 
             ' Walks fileNames from last to first, so the last name is appended first. Each file
@@ -62,10 +61,8 @@ Public Class Form1
                 pdf.totalPages(AddFileCounter) = theDoc.PageCount
                 pdf.pageTo(AddFileCounter) = pdf.totalPages(AddFileCounter)
                 ' Label text is "(from-to/total)"; a new 12-page file shows "(1-12/12)".
-                names(AddFileCounter) = "(" & pdf.pageFrom(AddFileCounter) & "-" & pdf.pageTo(AddFileCounter) & "/" & pdf.totalPages(AddFileCounter) & ")"
-
                 Dim lvi As ListViewItem
-                lvi = lstFiles.Items.Add(names(AddFileCounter))
+                lvi = lstFiles.Items.Add("(" & pdf.pageFrom(AddFileCounter) & "-" & pdf.pageTo(AddFileCounter) & "/" & pdf.totalPages(AddFileCounter) & ")")
                 lvi.SubItems.Add(fileNames(T))
                 lvi = Nothing
                 AddFileCounter = AddFileCounter + 1
@@ -85,7 +82,6 @@ Public Class Form1
         ' Load information kept in pdf into lstFiles ListView
         Dim counter As Integer = 0
         Dim k As Integer
-        Dim names(45000) As String
         Dim lvi As ListViewItem
 
         ' Rebuilding compacts the pdf arrays: every slot with a filename moves down to the next
@@ -101,8 +97,7 @@ Public Class Form1
                 pdf.totalPages(counter) = pdf.totalPages(k)
                 pdf.pageFrom(counter) = pdf.pageFrom(k)
                 pdf.pageTo(counter) = pdf.pageTo(k)
-                names(counter) = "(" & pdf.pageFrom(counter) & "-" & pdf.pageTo(counter) & "/" & pdf.totalPages(counter) & ")"
-                lvi = lstFiles.Items.Add(names(counter))
+                lvi = lstFiles.Items.Add("(" & pdf.pageFrom(counter) & "-" & pdf.pageTo(counter) & "/" & pdf.totalPages(counter) & ")")
                 lvi.SubItems.Add(pdf.filename(counter))
                 lvi = Nothing
                 ' The old slot is blanked only when the entry actually moved; blanking in place
@@ -173,13 +168,12 @@ Public Class Form1
 
 #Region "Split Variables"
 
-    Private Const fileContailOnePageErr As String = "No Action can be taken on a single page file . Please select files with multiple " & vbCrLf & " pages that require split  function to be performd"
+    Private Const fileContainsOnePageErr As String = "No Action can be taken on a single page file . Please select files with multiple " & vbCrLf & " pages that require split  function to be performd"
     Dim splitAndView As Boolean = False
     Dim totalPage As Integer
     Dim splitpageRange As Boolean = False
-    Dim InitDestDerectory As String
+    Dim InitDestDirectory As String
     Dim sourceFileName As String
-    Dim desFileName As String
     Dim sourceFilePath As String
 
 #End Region
@@ -223,7 +217,7 @@ Public Class Form1
                     temp = sourceFilePath.Split("\"c, "/"c)
                     sourceFileName = temp(temp.GetUpperBound(0))
 
-                    InitDestDerectory = sourceFilePath.Replace(sourceFileName, "")
+                    InitDestDirectory = sourceFilePath.Replace(sourceFileName, "")
 
                     theDoc.Read(sourceFilePath)
                     totalPage = theDoc.PageCount
@@ -244,12 +238,12 @@ Public Class Form1
                     showPreviewSplit(sourceFilePath)
 
                     txtbasefile.Text = ""
-                    txtDestination.Text = InitDestDerectory
+                    txtDestination.Text = InitDestDirectory
                     splitAndView = False
                     chkusername.Checked = False
 
                     If totalPage = 1 Then
-                        MsgBox(fileContailOnePageErr, MsgBoxStyle.OkOnly, "Message")
+                        MsgBox(fileContainsOnePageErr, MsgBoxStyle.OkOnly, "Message")
                     Else
                         btnSplit.Enabled = True
                         If pdf.IsARInstalled() Then
@@ -325,7 +319,7 @@ Public Class Form1
 
     Private Sub rdosoucefolder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdosoucefolder.CheckedChanged
         If rdosoucefolder.Checked Then
-            txtDestination.Text = InitDestDerectory
+            txtDestination.Text = InitDestDirectory
         End If
     End Sub
 
@@ -334,7 +328,7 @@ Public Class Form1
         ' source folder.
         If rdoinfolder.Checked Then
         Else
-            txtDestination.Text = InitDestDerectory
+            txtDestination.Text = InitDestDirectory
         End If
     End Sub
 
@@ -376,7 +370,7 @@ Public Class Form1
 
     Private Sub btnMoveUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveUp.Click
         Dim intNewIndex, intOldIndex As Integer
-        Dim From, by, inc As Integer
+        Dim temppageFrom, temppageTo, temptotalPages As Integer
         Dim tempfileName As String
 
         If lstFiles.SelectedItems.Count = 0 Then
@@ -389,9 +383,9 @@ Public Class Form1
             If intNewIndex > 0 And lstFiles.SelectedItems(0).Index > 0 Then
                 intNewIndex -= 1
 
-                From = pdf.pageFrom(intNewIndex)
-                by = pdf.pageTo(intNewIndex)
-                inc = pdf.totalPages(intNewIndex)
+                temppageFrom = pdf.pageFrom(intNewIndex)
+                temppageTo = pdf.pageTo(intNewIndex)
+                temptotalPages = pdf.totalPages(intNewIndex)
                 tempfileName = pdf.filename(intNewIndex)
 
                 pdf.pageFrom(intNewIndex) = pdf.pageFrom(intOldIndex)
@@ -399,9 +393,9 @@ Public Class Form1
                 pdf.totalPages(intNewIndex) = pdf.totalPages(intOldIndex)
                 pdf.filename(intNewIndex) = pdf.filename(intOldIndex)
 
-                pdf.pageFrom(intOldIndex) = From
-                pdf.pageTo(intOldIndex) = by
-                pdf.totalPages(intOldIndex) = inc
+                pdf.pageFrom(intOldIndex) = temppageFrom
+                pdf.pageTo(intOldIndex) = temppageTo
+                pdf.totalPages(intOldIndex) = temptotalPages
                 pdf.filename(intOldIndex) = tempfileName
 
                 refreshList()
@@ -413,7 +407,7 @@ Public Class Form1
     End Sub
     Private Sub btnMoveDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveDown.Click
         Dim intNewIndex, intOldIndex As Integer
-        Dim From, by, inc As Integer
+        Dim temppageFrom, temppageTo, temptotalPages As Integer
         Dim tempfileName As String
 
         If lstFiles.SelectedItems.Count = 0 Then
@@ -426,9 +420,9 @@ Public Class Form1
             If intNewIndex < AddFileCounter - 1 And lstFiles.SelectedItems(0).Index >= 0 Then
                 intNewIndex += 1
 
-                From = pdf.pageFrom(intNewIndex)
-                by = pdf.pageTo(intNewIndex)
-                inc = pdf.totalPages(intNewIndex)
+                temppageFrom = pdf.pageFrom(intNewIndex)
+                temppageTo = pdf.pageTo(intNewIndex)
+                temptotalPages = pdf.totalPages(intNewIndex)
                 tempfileName = pdf.filename(intNewIndex)
 
                 pdf.pageFrom(intNewIndex) = pdf.pageFrom(intOldIndex)
@@ -436,9 +430,9 @@ Public Class Form1
                 pdf.totalPages(intNewIndex) = pdf.totalPages(intOldIndex)
                 pdf.filename(intNewIndex) = pdf.filename(intOldIndex)
 
-                pdf.pageFrom(intOldIndex) = From
-                pdf.pageTo(intOldIndex) = by
-                pdf.totalPages(intOldIndex) = inc
+                pdf.pageFrom(intOldIndex) = temppageFrom
+                pdf.pageTo(intOldIndex) = temppageTo
+                pdf.totalPages(intOldIndex) = temptotalPages
                 pdf.filename(intOldIndex) = tempfileName
 
                 refreshList()

@@ -8,7 +8,7 @@ Partial Public Class Form11
     ''' <summary>
     ''' This is shown when the chosen file has exactly one page.
     ''' </summary>
-    Const fileContailOnePageErr As String = "No Action can be taken on a single page file . Please select files with multiple " & ControlChars.CrLf & " pages that require split  function to be performd"
+    Const fileContainsOnePageErr As String = "No Action can be taken on a single page file . Please select files with multiple " & ControlChars.CrLf & " pages that require split  function to be performd"
     Const SelectFileTitle As String = "Select your PDF File"
 
     ''' <summary>
@@ -18,10 +18,10 @@ Partial Public Class Form11
     Private splitAndView As Boolean = False
     Private totalPage As Integer
     Private splitpageRange As Boolean = False
-    Private InitDestDerectory As String
+    Private InitDestDirectory As String
 
 
-    Private sourceFileName, desFileName, sourceFilePath As String
+    Private sourceFileName, sourceFilePath As String
     ''' <summary>
     ''' This is both the next free slot in the pdf arrays and the number of files in the merge list.
     ''' Add, remove and clear keep it in step with the list.
@@ -62,7 +62,6 @@ Partial Public Class Form11
     ''' </summary>
     Private Sub loadList(ByVal fileNames As String())
         Dim i As Integer
-        Dim temp(45000) As String
         Try
             Dim doc As New Doc
             ' One Doc is reused for every read. A file that cannot be read is left out, its slot
@@ -79,9 +78,8 @@ Partial Public Class Form11
                 pdf.totalPages(AddFileCounter) = doc.PageCount
 
                 pdf.pageTo(AddFileCounter) = pdf.totalPages(AddFileCounter)
-                temp(AddFileCounter) = "(" & pdf.pageFrom(AddFileCounter) & "-" & pdf.pageTo(AddFileCounter) & "/" & pdf.totalPages(AddFileCounter) & ")"
 
-                Dim lv As ListViewItem = Me.lstFiles.Items.Add(temp(AddFileCounter))
+                Dim lv As ListViewItem = Me.lstFiles.Items.Add("(" & pdf.pageFrom(AddFileCounter) & "-" & pdf.pageTo(AddFileCounter) & "/" & pdf.totalPages(AddFileCounter) & ")")
                 lv.SubItems.Add(fileNames(i))
                 lv = Nothing
 
@@ -99,7 +97,6 @@ Partial Public Class Form11
     ''' </summary>
     Public Sub refreshList()
         Dim i As Integer
-        Dim temp(45000) As String
         Dim k As Integer = 0
         Me.lstFiles.Items.Clear()
 
@@ -109,9 +106,8 @@ Partial Public Class Form11
                 pdf.totalPages(k) = pdf.totalPages(i)
                 pdf.pageFrom(k) = pdf.pageFrom(i)
                 pdf.pageTo(k) = pdf.pageTo(i)
-                temp(k) = "(" & pdf.pageFrom(k) & "-" & pdf.pageTo(k) & "/" & pdf.totalPages(k) & ")"
 
-                Dim lv As ListViewItem = Me.lstFiles.Items.Add(temp(k))
+                Dim lv As ListViewItem = Me.lstFiles.Items.Add("(" & pdf.pageFrom(k) & "-" & pdf.pageTo(k) & "/" & pdf.totalPages(k) & ")")
                 lv.SubItems.Add(pdf.filename(k))
 
                 lv = Nothing
@@ -211,7 +207,7 @@ Partial Public Class Form11
                     ' without it. For example, "C:\docs\a.pdf" gives "a.pdf" and "C:\docs\".
                     Dim s_Array() As String = sourceFilePath.Split("\"c)
                     sourceFileName = s_Array(s_Array.GetUpperBound(0))
-                    InitDestDerectory = sourceFilePath.Replace(sourceFileName, "")
+                    InitDestDirectory = sourceFilePath.Replace(sourceFileName, "")
 
 
                     Doc.Read(sourceFilePath)
@@ -237,12 +233,12 @@ Partial Public Class Form11
 
                     showPreviewSplit(sourceFilePath)
                     txtbasefile.Text = ""
-                    txtDestination.Text = InitDestDerectory
+                    txtDestination.Text = InitDestDirectory
                     splitAndView = False
                     chkusername.Checked = False
                     If totalPage = 1 Then
 
-                        MsgBox(fileContailOnePageErr, MsgBoxStyle.OkOnly, "Message")
+                        MsgBox(fileContainsOnePageErr, MsgBoxStyle.OkOnly, "Message")
 
                     Else
                         btnSplit.Enabled = True
@@ -310,7 +306,7 @@ Partial Public Class Form11
 
     Private Sub rdosoucefolder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdosoucefolder.CheckedChanged
         If rdosoucefolder.Checked Then
-            txtDestination.Text = InitDestDerectory
+            txtDestination.Text = InitDestDirectory
         End If
     End Sub
 
@@ -322,7 +318,7 @@ Partial Public Class Form11
         If rdoinfolder.Checked Then
 
         Else
-            txtDestination.Text = InitDestDerectory
+            txtDestination.Text = InitDestDirectory
         End If
 
     End Sub
