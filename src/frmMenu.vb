@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On 
-Imports ABCpdf
 Imports LicenseDNA
 ''' <summary>
 ''' Main MDI window. Split and Merge each open a new Form1 child on the matching tab, so several
@@ -44,21 +43,21 @@ Public Class frmMenu
     End Sub
 
     Private Sub mnuabout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuabout.Click
-        Dim frm2007 As frmabout
-        frm2007 = New frmabout
+        Dim aboutForm As frmabout
+        aboutForm = New frmabout
 
         If m_bEval = False Then
-            frm2007.lblLicenseInfo.Text = "Full License"
-            frm2007.btnBuy.Visible = False
+            aboutForm.lblLicenseInfo.Text = "Full License"
+            aboutForm.btnBuy.Visible = False
 
         Else
-            frm2007.lblLicenseInfo.Text = "Trial License"
-            frm2007.btnBuy.Visible = True
+            aboutForm.lblLicenseInfo.Text = "Trial License"
+            aboutForm.btnBuy.Visible = True
         End If
 
-        frm2007.MdiParent = Me
-        frm2007.Show()
-        frm2007.WindowState = FormWindowState.Normal
+        aboutForm.MdiParent = Me
+        aboutForm.Show()
+        aboutForm.WindowState = FormWindowState.Normal
 
     End Sub
 
