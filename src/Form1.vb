@@ -39,7 +39,7 @@ Public Class Form1
     ''' that cannot be read is left out, its slot freed, and the remaining files are still added.
     ''' </summary>
     Private Sub loadList(ByVal fileNames() As String)
-        ' Approve fiel selected for addition to the merge list
+        ' Approve files selected for addition to the merge list
         Try
             Dim theDoc As New WebSupergoo.ABCpdf7.Doc
             Dim T As Integer
@@ -57,7 +57,7 @@ Public Class Form1
                 End Try
                 pdf.pageFrom(AddFileCounter) = 1
 
-                'use data from document to fill in arraies
+                'use data from document to fill in arrays
                 pdf.totalPages(AddFileCounter) = theDoc.PageCount
                 pdf.pageTo(AddFileCounter) = pdf.totalPages(AddFileCounter)
                 ' Label text is "(from-to/total)"; a new 12-page file shows "(1-12/12)".
